@@ -25,7 +25,6 @@ Partial Public Class frmDownload
     Private MapImageList As New System.Windows.Forms.ImageList
     Private RectActive As Boolean = False
     Private AOIButtonClicked As Boolean = False
-    Private ProgressTimer As New System.Windows.Forms.Timer
 
     Public Property DataCount As Integer
     Property PCodeCount() As Integer

@@ -1,6 +1,5 @@
 Imports WRDB.Providers
 Imports WRDB.Tables
-Imports System.Data.SqlClient
 Imports System.Net.Mail
 Imports WRDB.DataWeb
 
@@ -33,6 +32,7 @@ Partial Public Class frmDownload
             lstDataSource.SelectedIndex = 0
 
             GetWindowPos(REGAPP, Me)
+            dtStart.CustomFormat = MyDateFormat() : dtEnd.CustomFormat = MyDateFormat()
 
             With cboMapType
                 .DropDownStyle = ComboBoxStyle.DropDownList
@@ -187,6 +187,7 @@ Partial Public Class frmDownload
             If lstDataSource.SelectedIndex = -1 Then Exit Sub
             WebProvider = DataWeb.clsWebProvider.GetWebProvider(lstDataSource.SelectedIndex)
             WebProvider.AreaOfInterest = AreaOfInterest
+            WebProvider.dictFIPS = _dictFIPS : WebProvider.dictPCodeLookup = _dictPCodeLookup
             If WebProvider Is Nothing Then
                 If System.Diagnostics.Debugger.IsAttached = False Then
                     WarningMsg("This data source is not yet implemented.")
@@ -274,7 +275,7 @@ Partial Public Class frmDownload
     Private Sub lvSeries_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvSeries.ItemChecked
         If lvSeries.Visible Then
             e.Item.Selected = True
-            UpdateResultCount()
+            UpdateResultCount(True)
             ShowProgress(False, -1)
         End If
     End Sub

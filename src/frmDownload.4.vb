@@ -12,7 +12,7 @@ Imports WRDB.Data
 Partial Public Class frmDownload
     Inherits System.Windows.Forms.Form
 
-    Private WithEvents ProgressTimer As System.Windows.Forms.Timer
+    Private WithEvents ProgressTimer As New System.Windows.Forms.Timer
 
 #Region "Tab Control Events"
     Private Sub tabSelect_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabSelect.SelectedIndexChanged

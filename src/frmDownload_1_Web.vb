@@ -291,7 +291,7 @@ Partial Public Class frmDownload
                         Application.DoEvents()
                     End While
                 Else
-                    If Not .GetResults() Then Return False
+                    If Not .GetResults(txtFilterStaName.Text) Then Return False
                 End If
                 If Not .LastException Is Nothing Then Throw .LastException
                 ' The label now shows the rows actually retrieved, replacing the earlier estimate.

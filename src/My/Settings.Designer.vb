@@ -132,6 +132,46 @@ Namespace My
                 Return CType(Me("WRDBDownload_NWISDV_GetWSService"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://waterservices.usgs.gov/nwis/site/"),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property WRDBDownload_NWISSite_SiteService() As String
+            Get
+                Return CType(Me("WRDBDownload_NWISSite_SiteService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://waterservices.usgs.gov/nwis/iv/"),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property WRDBDownload_NWISIV_IVService() As String
+            Get
+                Return CType(Me("WRDBDownload_NWISIV_IVService"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.ncei.noaa.gov/"),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property WRDBDownload_NCDC_Service() As String
+            Get
+                Return CType(Me("WRDBDownload_NCDC_Service"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost/DataWeb/"),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property WRDBDownload_DataWeb_Service() As String
+            Get
+                Return CType(Me("WRDBDownload_DataWeb_Service"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,18 @@
+Imports GMap.NET
+
+Public Class AreaOfInterestTests
+
+    <Fact>
+    Public Sub DragOnMapSetsAreaBoxesAndListsStations()
+        RunUI(Sub()
+                  Dim frm = OpenDialog(0, #1/1/2019#, #12/31/2021#)
+                  DragArea(frm, 33.95, -84.6, 33.6, -84.1)
+                  Assert.Equal(33.6, CDbl(frm.txtLatMin.Text), 1)
+                  Assert.Equal(33.95, CDbl(frm.txtLatMax.Text), 1)
+                  Assert.Equal(-84.6, CDbl(frm.txtLonMin.Text), 1)
+                  Assert.Equal(-84.1, CDbl(frm.txtLonMax.Text), 1)
+                  Assert.Equal({"21GAEPD-12030101", "21GAEPD-12030102", "21GAEPD-12030103", "ARCWQ-NANCY01"}, Texts(frm.lvStations).OrderBy(Function(s) s))
+              End Sub)
+    End Sub
+
+End Class
