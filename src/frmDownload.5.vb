@@ -175,6 +175,7 @@ Partial Public Class frmDownload
                             Else
                                 sw_Data.WriteLine(StringFormat("{0}\t{1}\t{2}\t{3}\t{4}\t{5}\t{6}\t{7}\t{8}", _
                                                               .StationID, .DateTime, .PCode, TestNull(.DepthM, DBNull.Value), .CCode, .SCode, .LCode, .RCode, TestNull(.Result, "")))
+                                AddValidate("CCode", .CCode) : AddValidate("SCode", .SCode) : AddValidate("LCode", .LCode) : AddValidate("RCode", .RCode)
                             End If
 
                             ' This counts every record that passed the filter, whether or not a

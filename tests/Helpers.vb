@@ -41,8 +41,10 @@ Public Module Helpers
         Using done As New ManualResetEventSlim
             Work.Add(Sub()
                          Try
-                             Dim messages = AnswerModals(Body)
-                             If messages.Count > 0 Then Throw New Exception("Message shown: " & String.Join(" | ", messages))
+                             Messages.Clear()
+                             ModalAnswer = Nothing
+                             AnswerModals(Body)
+                             If Messages.Count > 0 Then Throw New Exception("Message shown: " & String.Join(" | ", Messages))
                          Catch ex As Exception
                              failure = ex
                          Finally
@@ -66,25 +68,31 @@ Public Module Helpers
         Return New clsProject(Name, Path.Combine(folder, "Sample.db"))
     End Function
 
-    ''' <summary>
-    ''' While Body runs, each modal window that opens is handed to Answer (message boxes by their
-    ''' text, other forms themselves); Answer must close it. Returns the message box texts seen.
-    ''' </summary>
-    Public Function AnswerModals(ByVal Body As Action, Optional ByVal Answer As Action(Of Form) = Nothing) As List(Of String)
-        Dim messages As New List(Of String)
-        Dim known As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+    ''' <summary>Answers the modal forms other than message boxes while a test runs; it must close them.</summary>
+    Public ModalAnswer As Action(Of Form)
+    Private ReadOnly Messages As New List(Of String)
+
+    ''' <summary>The texts of the message boxes shown (and closed) so far in this test.</summary>
+    Public Function TakeMessages() As List(Of String)
+        Dim lst As New List(Of String)(Messages)
+        Messages.Clear()
+        Return lst
+    End Function
+
+    ''' <summary>While Body runs, each message box is recorded and closed, and other modal forms go to ModalAnswer.</summary>
+    Private Sub AnswerModals(ByVal Body As Action)
+        Dim known As New HashSet(Of Form)
         Dim timer As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                       If known.Contains(f) OrElse Not f.Visible Then Continue For
+                                       If known.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
                                        known.Add(f)
-                                       If f.GetType.Name = "MessageBoxForm" Then
-                                           messages.Add(String.Join(" ", f.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) x.GetValue(f))))
+                                       If f.GetType.Name = "MessageBoxForm" OrElse ModalAnswer Is Nothing Then
+                                           Messages.Add(String.Join(" ", f.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) x.GetValue(f))))
                                            f.Close()
-                                       ElseIf Answer IsNot Nothing Then
-                                           Answer(f)
                                        Else
-                                           f.Close()
+                                           Dim answer As Action(Of Form) = ModalAnswer
+                                           f.BeginInvoke(Sub() answer(f))
                                        End If
                                    Next
                                End Sub
@@ -94,8 +102,7 @@ Public Module Helpers
         Finally
             timer.Dispose()
         End Try
-        Return messages
-    End Function
+    End Sub
 
     ''' <summary>The dialog shown on a new sample project, with the source and dates chosen.</summary>
     Public Function OpenDialog(ByVal Source As Integer, ByVal StartDate As Date, ByVal EndDate As Date, Optional ByRef Project As clsProject = Nothing, Optional ByRef Ini As clsWRDBIniFile = Nothing) As frmDownload
@@ -139,15 +146,32 @@ Public Module Helpers
         Return GetType(frmDownload).GetField("WebProvider", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
     End Function
 
-    ''' <summary>Presses Import; the mapping dialog is answered by its Select All buttons and OK.</summary>
-    Public Function Import(ByVal frm As frmDownload) As List(Of String)
-        Return AnswerModals(Sub() frm.btnOK.PerformClick(),
-                            Sub(f)
-                                Dim m As frmMapping = f
-                                m.btnSelectAllSta.PerformClick()
-                                m.btnSelectAllPCode.PerformClick()
-                                m.OK_Button.PerformClick()
-                            End Sub)
+    ''' <summary>
+    ''' Presses Import and answers the mapping dialog as a user: the downloaded codes in Map get the
+    ''' project's code (from the Convert To list) and multiplier, then Select All on both tabs and OK.
+    ''' </summary>
+    Public Sub Import(ByVal frm As frmDownload, Optional ByVal Map As Dictionary(Of String, String) = Nothing, Optional ByVal Multipliers As Dictionary(Of String, Single) = Nothing)
+        ModalAnswer = Sub(f)
+                          Dim m As frmMapping = f
+                          For Each dg As DataGridView In {m.dgStations, m.dgParameters}
+                              Dim items = CType(dg.Columns(4), DataGridViewComboBoxColumn).Items.Cast(Of String)
+                              For Each dr As DataRow In CType(dg.DataSource, DataTable).Rows
+                                  If Map IsNot Nothing AndAlso Map.ContainsKey(dr(1)) Then dr(0) = True : dr(4) = items.First(Function(i) i.StartsWith(Map(dr(1)) & " - "))
+                                  If Multipliers IsNot Nothing AndAlso Multipliers.ContainsKey(dr(1)) Then dr(5) = Multipliers(dr(1))
+                              Next
+                          Next
+                          m.btnSelectAllSta.PerformClick()
+                          m.TabControl1.SelectedIndex = 1
+                          m.btnSelectAllPCode.PerformClick()
+                          m.OK_Button.PerformClick()
+                      End Sub
+        frm.btnOK.PerformClick()
+        ModalAnswer = Nothing
+    End Sub
+
+    ''' <summary>The fields of the import file's rows whose first field is ID and third PCode.</summary>
+    Public Function DataRows(ByVal ID As String, ByVal PCode As String) As List(Of String())
+        Return ImportRows("Data.txt").Select(Function(r) r.Split(vbTab)).Where(Function(f) f(0) = ID AndAlso f(2) = PCode).ToList
     End Function
 
     ''' <summary>The rows of an import file, header left out.</summary>

@@ -13,6 +13,26 @@ Namespace Global.WRDB.Controls
 
         Public Sub New(ByVal Grid As DataGridView)
             _Grid = Grid
+            ' Mono makes a grid's bound columns anew when its window is created, dropping their
+            ' settings and any column put in their place: the window is made now and the settings
+            ' are given back.
+            If Grid.IsHandleCreated Then Exit Sub
+            Dim before As List(Of DataGridViewColumn) = Grid.Columns.Cast(Of DataGridViewColumn).ToList
+            Dim h As IntPtr = Grid.Handle
+            For i As Integer = 0 To Math.Min(before.Count, Grid.Columns.Count) - 1
+                If Grid.Columns(i) IsNot before(i) Then CopySettings(before(i), Grid.Columns(i))
+            Next
+        End Sub
+
+        Private Shared Sub CopySettings(ByVal Source As DataGridViewColumn, ByVal Target As DataGridViewColumn)
+            With Target
+                .AutoSizeMode = Source.AutoSizeMode
+                .SortMode = Source.SortMode
+                .ReadOnly = Source.ReadOnly
+                .Visible = Source.Visible
+                .DefaultCellStyle = Source.DefaultCellStyle.Clone
+                .HeaderCell.Style = Source.HeaderCell.Style.Clone
+            End With
         End Sub
 
         ''' <summary>
@@ -23,11 +43,8 @@ Namespace Global.WRDB.Controls
             Dim col As DataGridViewComboBoxColumn = TryCast(_Grid.Columns(ColumnIndex), DataGridViewComboBoxColumn)
             If col Is Nothing Then
                 Dim old As DataGridViewColumn = _Grid.Columns(ColumnIndex)
-                col = New DataGridViewComboBoxColumn With {
-                    .Name = old.Name, .DataPropertyName = old.DataPropertyName, .HeaderText = old.HeaderText,
-                    .AutoSizeMode = old.AutoSizeMode, .SortMode = old.SortMode, .ReadOnly = old.ReadOnly,
-                    .DefaultCellStyle = old.DefaultCellStyle.Clone, .FlatStyle = FlatStyle.Flat}
-                col.HeaderCell.Style = old.HeaderCell.Style.Clone
+                col = New DataGridViewComboBoxColumn With {.Name = old.Name, .DataPropertyName = old.DataPropertyName, .HeaderText = old.HeaderText, .FlatStyle = FlatStyle.Flat}
+                CopySettings(old, col)
                 _Grid.Columns.RemoveAt(ColumnIndex)
                 _Grid.Columns.Insert(ColumnIndex, col)
             End If

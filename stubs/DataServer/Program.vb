@@ -63,7 +63,7 @@ Public Module Program
         Dim p As String = String.Join("/", parts).ToLower
         Select Case True
             Case parts.Length = 3 AndAlso {"storet", "nwisqw", "gaepd"}.Contains(parts(0).ToLower) AndAlso parts(2).ToLower = "search"
-                Return IIf(parts(1).ToLower = "station", WqxStations(parts(0).ToLower, q), WqxResults(parts(0).ToLower, q))
+                Return If(parts(1).ToLower = "station", WqxStations(parts(0).ToLower, q), WqxResults(parts(0).ToLower, q))
             Case p = "nwis/site"
                 Return NwisSites(q)
             Case p = "nwis/dv" OrElse p = "nwis/iv"
