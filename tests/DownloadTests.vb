@@ -33,4 +33,62 @@ Public Class DownloadTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub NwisDailyValuesDownloadWritesImportFiles()
+        RunUI(Sub()
+                  Dim frm = OpenDialog(2, #6/1/2020#, #6/30/2020#)
+                  DragArea(frm, 33.95, -84.6, 33.6, -84.1)
+                  Assert.Equal({"02203700", "02336000", "02336300"}, Texts(frm.lvStations).OrderBy(Function(s) s))
+                  frm.lvStations.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "02203700").Checked = False
+                  frm.tabSelect.SelectedTab = frm.TabPageParameters
+                  Assert.Equal({"00010", "00060"}, Texts(frm.lvParameters).OrderBy(Function(s) s))
+                  Assert.Equal("40", frm.lblDataCount.Text)
+                  Import(frm, New Dictionary(Of String, String) From {{"02336000", "CHATT-ATL"}, {"00060", "FLOW"}})
+                  Assert.Equal(40, ImportRows("Data.txt").Count)
+                  Dim flow = DataRows("CHATT-ATL", "FLOW")
+                  Assert.Equal(Enumerable.Range(0, 10).Select(Function(d) CStr(2100 + d * 10)), flow.Select(Function(f) f(8)))
+                  Assert.All(flow, Sub(f) Assert.Equal("A", f(7)))
+                  Assert.Equal(10, DataRows("PEACHTREE_CREEK_AT_ATLANT", "00010").Count)
+                  Assert.Equal({"USGS" & vbTab & "U.S. Geological Survey"}, ImportRows("Agencies.txt"))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NcdcDownloadWritesImportFiles()
+        RunUI(Sub()
+                  Dim frm = OpenDialog(4, #6/1/2020#, #6/30/2020#)
+                  frm.lstNCDCCountry.Text = "United States"
+                  frm.lstNCDCState.Text = "Georgia"
+                  DragArea(frm, 33.95, -84.6, 33.6, -84.1)
+                  Assert.Equal({"72219013874", "72219503888", "72219653863"}, Texts(frm.lvStations).OrderBy(Function(s) s))
+                  Assert.Equal({"PRCP", "TMAX", "TMIN"}, Texts(frm.lvParameters).OrderBy(Function(s) s))
+                  Import(frm, New Dictionary(Of String, String) From {{"72219013874", "CHATT-ATL"}, {"TMAX", "TEMP"}})
+                  Assert.Equal(45, ImportRows("Data.txt").Count)
+                  Assert.Equal({"30", "31", "32", "33", "34"}, DataRows("CHATT-ATL", "TEMP").Select(Function(f) f(8)))
+                  Assert.Equal({"NCDC" & vbTab & "National Climatic Data Center"}, ImportRows("Agencies.txt"))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HisCentralDownloadWritesImportFiles()
+        RunUI(Sub()
+                  Dim frm = OpenDialog(5, #6/1/2020#, #6/30/2020#)
+                  DragArea(frm, 33.95, -84.6, 33.6, -84.1)
+                  Assert.Equal({"Chattahoochee Riverkeeper Bacteria Monitoring", "Georgia Automated Environmental Monitoring Network", "NWIS Daily Values"}, Texts(frm.lvNetworks).OrderBy(Function(s) s))
+                  frm.tabSelect.SelectedTab = frm.TabPageNetworks
+                  frm.lvNetworks.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "NWIS Daily Values").Checked = True
+                  Assert.Equal({"NWISDV:02336000", "NWISDV:02336300"}, Texts(frm.lvStations).OrderBy(Function(s) s))
+                  frm.tabSelect.SelectedTab = frm.TabPageParameters
+                  Assert.Equal({"NWISDV:00010", "NWISDV:00060"}, Texts(frm.lvParameters).OrderBy(Function(s) s))
+                  frm.tabSelect.SelectedTab = frm.TabPageSeries
+                  Assert.Equal(3, frm.lvSeries.Items.Count)
+                  Assert.Equal("18", frm.lblDataCount.Text)
+                  Import(frm, New Dictionary(Of String, String) From {{"NWISDV:02336000", "CHATT-ATL"}, {"NWISDV:00060", "FLOW"}})
+                  Assert.Equal(18, ImportRows("Data.txt").Count)
+                  Assert.Equal(Enumerable.Range(0, 6).Select(Function(d) CStr(2100 + d * 15)), DataRows("CHATT-ATL", "FLOW").Select(Function(f) f(8)))
+                  Assert.Equal({"NWISDV" & vbTab & "NWIS Daily Values"}, ImportRows("Agencies.txt"))
+                  Assert.Contains("NWISDV:00060" & vbTab & "Discharge, cubic feet per second" & vbTab & "cfs", ImportRows("PCodes.txt").Select(Function(r) String.Join(vbTab, r.Split(vbTab).Take(3))).Select(Function(r) r.Replace("FLOW", "NWISDV:00060")))
+              End Sub)
+    End Sub
+
 End Class
