@@ -91,4 +91,20 @@ Public Class DownloadTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub NcdcStationsFollowCountryAndState()
+        RunUI(Sub()
+                  Dim frm = OpenDialog(4, #6/1/2020#, #6/30/2020#)
+                  frm.lstNCDCCountry.Text = "United States"
+                  frm.lstNCDCState.Text = "Georgia"
+                  DragArea(frm, 34.5, -87.5, 33, -84)
+                  Assert.Equal({"72219013874", "72219503888", "72219653863"}, Texts(frm.lvStations).OrderBy(Function(s) s))
+                  frm.lstNCDCState.Text = "Alabama"
+                  Assert.Equal({"72228013876"}, Texts(frm.lvStations))
+                  frm.lstNCDCCountry.Text = "Canada"
+                  Assert.False(frm.lstNCDCState.Enabled)
+                  Assert.Empty(frm.lvStations.Items)
+              End Sub)
+    End Sub
+
 End Class

@@ -1,0 +1,61 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports WRDB.DataWeb
+
+''' <summary>The worker-thread contract between frmDownload and its web provider.</summary>
+Public Class ProviderContractTests
+
+    ''' <summary>The dialog on STORET, its provider pointed at Address.</summary>
+    Private Function DialogOn(ByVal Address As String) As frmDownload
+        Dim frm = OpenDialog(0, #1/1/2020#, #12/31/2020#)
+        GetType(frmDownload).GetField("WebProvider", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm,
+            New clsWQXProvider(clsWebProvider.enumProviderType.STORET, "", "", Address, Address))
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub WorkerExceptionReachesTheDialog()
+        RunUI(Sub()
+                  ' Nothing listens on the port: the request fails on the worker thread.
+                  Dim l As New TcpListener(IPAddress.Loopback, 0)
+                  l.Start()
+                  Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+                  l.Stop()
+                  Dim frm = DialogOn(String.Format("http://localhost:{0}/", port))
+                  DragArea(frm, 33.95, -84.6, 33.6, -84.1)
+                  Dim shown = TakeMessages()
+                  Assert.Single(shown)
+                  Assert.Contains("Unable to connect to database server", shown(0))
+                  Assert.NotNull(Provider(frm).LastException)
+                  Assert.Empty(frm.lvStations.Items)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CancelStopsTheRunningRequest()
+        RunUI(Sub()
+                  ' The listener takes the connection and never answers.
+                  Dim silent As New TcpListener(IPAddress.Loopback, 0)
+                  silent.Start()
+                  Try
+                      Dim frm = DialogOn(String.Format("http://localhost:{0}/", CType(silent.LocalEndpoint, IPEndPoint).Port))
+                      Dim clickCancel As New Windows.Forms.Timer With {.Interval = 1500}
+                      AddHandler clickCancel.Tick, Sub()
+                                                       clickCancel.Stop()
+                                                       GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.lnkCancel, {New LinkLabelLinkClickedEventArgs(Nothing)})
+                                                   End Sub
+                      clickCancel.Start()
+                      Dim watch = Stopwatch.StartNew
+                      DragArea(frm, 33.95, -84.6, 33.6, -84.1)
+                      ' Uncancelled, the request would wait for the 100 s time-out.
+                      Assert.InRange(watch.Elapsed.TotalSeconds, 1, 15)
+                      Assert.Null(Provider(frm).LastException)
+                      Assert.Empty(frm.lvStations.Items)
+                  Finally
+                      silent.Stop()
+                  End Try
+              End Sub)
+    End Sub
+
+End Class
