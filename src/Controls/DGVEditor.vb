@@ -37,7 +37,8 @@ Namespace Global.WRDB.Controls
 
         ''' <summary>
         ''' Makes the column a combo box column on the same data with these items; a column that is
-        ''' one already gets the new items.
+        ''' one already gets the items it lacks (its list is not cleared, so a cell being edited keeps
+        ''' its value).
         ''' </summary>
         Public Sub SetColumnFormat(ByVal ColumnType As enumColumnTypes, ByVal ColumnIndex As Integer, ByVal Items As List(Of String))
             Dim col As DataGridViewComboBoxColumn = TryCast(_Grid.Columns(ColumnIndex), DataGridViewComboBoxColumn)
@@ -48,8 +49,9 @@ Namespace Global.WRDB.Controls
                 _Grid.Columns.RemoveAt(ColumnIndex)
                 _Grid.Columns.Insert(ColumnIndex, col)
             End If
-            col.Items.Clear()
-            col.Items.AddRange(Items.ToArray)
+            For Each item As String In Items
+                If Not col.Items.Contains(item) Then col.Items.Add(item)
+            Next
         End Sub
 
     End Class
