@@ -15,4 +15,17 @@ Public Class AreaOfInterestTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ClickOnMarkerTogglesItsStation()
+        RunUI(Sub()
+                  Dim frm = OpenDialog(1, #1/1/2020#, #12/31/2020#)
+                  DragArea(frm, 33.95, -84.6, 33.6, -84.1)
+                  ' The stations arrive out of list order, so marker and row must be paired after sorting.
+                  ClickMap(frm, New PointLatLng(33.6712, -84.1833))
+                  Assert.Equal({"USGS-02336000", "USGS-02336300"}, frm.lvStations.CheckedItems.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(s) s))
+                  ClickMap(frm, New PointLatLng(33.6712, -84.1833))
+                  Assert.Equal(3, frm.lvStations.CheckedItems.Count)
+              End Sub)
+    End Sub
+
 End Class

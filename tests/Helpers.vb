@@ -136,7 +136,7 @@ Public Module Helpers
 
     ''' <summary>A click with the left button on the map at the point (mouse moved there first).</summary>
     Public Sub ClickMap(ByVal frm As frmDownload, ByVal p As PointLatLng)
-        Dim pt As Point = frm.Map.FromLatLngToLocal(p)
+        Dim pt As Point = frm.Map.FromLatLngToLocal(p) - New Size(0, 4)
         Mouse(frm.Map, "OnMouseMove", MouseButtons.None, pt)
         Mouse(frm.Map, "OnMouseClick", MouseButtons.Left, pt)
         Application.DoEvents()

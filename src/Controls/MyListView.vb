@@ -16,8 +16,13 @@ Namespace Global.WRDB.Controls
             View = View.Details
         End Sub
 
-        ''' <summary>Starts the list afresh (no rows, no columns) with these columns.</summary>
+        ''' <summary>
+        ''' Starts the list afresh (no rows, no columns) with these columns. The list's window is
+        ''' made first: a list sorts its rows only once it has one, and the callers pair row i
+        ''' with other things in the order shown.
+        ''' </summary>
         Public Sub AddColumns(ByVal ParamArray Names() As String)
+            Dim h As IntPtr = Handle
             Clear()
             View = View.Details
             For Each s As String In Names
