@@ -16,13 +16,8 @@ Namespace Global.WRDB.Controls
             View = View.Details
         End Sub
 
-        ''' <summary>
-        ''' Starts the list afresh (no rows, no columns) with these columns. The list's window is
-        ''' made first: a list sorts its rows only once it has one, and the callers pair row i
-        ''' with other things in the order shown.
-        ''' </summary>
+        ''' <summary>Starts the list afresh (no rows, no columns) with these columns.</summary>
         Public Sub AddColumns(ByVal ParamArray Names() As String)
-            Dim h As IntPtr = Handle
             Clear()
             View = View.Details
             For Each s As String In Names
@@ -37,7 +32,16 @@ Namespace Global.WRDB.Controls
                 item.SubItems.Add(CStr(TestNull(Values(i), "")))
             Next
             item.Tag = Tag
-            Return Items.Add(item)
+            ' A list sorts its rows only once it has a window, and callers pair row i with the i-th
+            ' row shown: the row goes to its sorted place now.
+            Dim place As Integer = Items.Count
+            If Sorting <> SortOrder.None Then
+                place = 0
+                While place < Items.Count AndAlso String.Compare(Items(place).Text, item.Text) * IIf(Sorting = SortOrder.Ascending, 1, -1) <= 0
+                    place += 1
+                End While
+            End If
+            Return Items.Insert(place, item)
         End Function
 
         Public Sub CheckAll(ByVal Checked As Boolean)
