@@ -105,8 +105,9 @@ Partial Public Class frmDownload
                 'Retrieve mapped dictionaries from mapping form
                 Dim dictMapStations As Dictionary(Of String, String) = .SelectedStations
                 Dim dictMapParameters As Dictionary(Of String, String()) = .SelectedParameters
-                MinDate = .dtStart.Value
-                MaxDate = .dtEnd.Value
+                ' The mapping dialog's dates run from 0:00 on the start day to 23:59 on the end day.
+                MinDate = .dtStart.Value.Date
+                MaxDate = .dtEnd.Value.Date.AddDays(1).AddSeconds(-1)
 
                 'Dispose of the mapping form
                 .Dispose()

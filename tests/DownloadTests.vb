@@ -36,7 +36,7 @@ Public Class DownloadTests
     <Fact>
     Public Sub NwisDailyValuesDownloadWritesImportFiles()
         RunUI(Sub()
-                  Dim frm = OpenDialog(2, #6/1/2020#, #6/30/2020#)
+                  Dim frm = OpenDialog(2, #6/1/2020 1:00:00 PM#, #6/30/2020 1:00:00 PM#)
                   DragArea(frm, 33.95, -84.6, 33.6, -84.1)
                   Assert.Equal({"02203700", "02336000", "02336300"}, Texts(frm.lvStations).OrderBy(Function(s) s))
                   frm.lvStations.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "02203700").Checked = False

@@ -292,6 +292,11 @@ Namespace GMap.NET.WindowsForms
             MyBase.OnMouseMove(e)
         End Sub
 
+        Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
+            UpdateMouseOver(New Point(-1, -1))
+            MyBase.OnMouseLeave(e)
+        End Sub
+
         Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
             If e.Button = DragButton Then Dragging = False
             MyBase.OnMouseUp(e)
