@@ -320,7 +320,7 @@ Namespace GMap.NET.WindowsForms
             Dim g As Graphics = e.Graphics
             g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
             Dim view As RectLatLng = CurrentViewArea
-            Dim stepDeg As Double = Math.Max(0.01, Math.Pow(10, Math.Floor(Math.Log10(Math.Max(view.WidthLng, 0.001) / 4))))
+            Dim stepDeg As Double = Math.Max(0.001, Math.Pow(10, Math.Ceiling(Math.Log10(Math.Max(view.WidthLng, 0.001) / 10))))
             Using gridPen As New Pen(Color.FromArgb(180, 196, 214))
                 For lng As Double = Math.Ceiling(view.Lng / stepDeg) * stepDeg To view.Lng + view.WidthLng Step stepDeg
                     Dim x As Integer = FromLatLngToLocal(New PointLatLng(_Position.Lat, lng)).X
