@@ -5,6 +5,8 @@ Public Class DownloadTests
     Public Sub StoretDownloadWritesImportFiles()
         RunUI(Sub()
                   Dim frm = OpenDialog(0, #1/1/2020#, #12/31/2020#)
+                  DragArea(frm, 33.5, -84.0, 33.3, -83.8)
+                  Assert.Empty(frm.lvStations.Items)
                   DragArea(frm, 33.95, -84.6, 33.6, -84.1)
                   Assert.Equal({"21GAEPD-12030101", "21GAEPD-12030102", "ARCWQ-NANCY01"}, Texts(frm.lvStations).OrderBy(Function(s) s))
                   frm.lvStations.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "ARCWQ-NANCY01").Checked = False

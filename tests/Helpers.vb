@@ -123,8 +123,9 @@ Public Module Helpers
         GetType(Control).GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Map, {New MouseEventArgs(Button, 1, p.X, p.Y, 0)})
     End Sub
 
-    ''' <summary>Set Area of Interest, then a left-button drag on the map from one corner to the other.</summary>
+    ''' <summary>Set Area of Interest (on the Setup tab), then a left-button drag on the map from one corner to the other.</summary>
     Public Sub DragArea(ByVal frm As frmDownload, ByVal North As Double, ByVal West As Double, ByVal South As Double, ByVal East As Double)
+        frm.tabSelect.SelectedIndex = 0
         frm.btnSetAOI.PerformClick()
         Dim p1 As Point = frm.Map.FromLatLngToLocal(New PointLatLng(North, West)), p2 As Point = frm.Map.FromLatLngToLocal(New PointLatLng(South, East))
         Mouse(frm.Map, "OnMouseDown", MouseButtons.Left, p1)
