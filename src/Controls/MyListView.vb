@@ -58,6 +58,16 @@ Namespace Global.WRDB.Controls
             Next
         End Sub
 
+        ''' <summary>Mono loses the column headers of a list hidden and shown again; setting the header style anew brings them back.</summary>
+        Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            If Visible AndAlso HeaderStyle <> ColumnHeaderStyle.None Then
+                Dim style As ColumnHeaderStyle = HeaderStyle
+                HeaderStyle = ColumnHeaderStyle.None
+                HeaderStyle = style
+            End If
+        End Sub
+
         Protected Overrides Sub OnItemSelectionChanged(ByVal e As ListViewItemSelectionChangedEventArgs)
             If HideSelectedRow AndAlso e.IsSelected Then
                 e.Item.Selected = False
