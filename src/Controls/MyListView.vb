@@ -12,10 +12,6 @@ Namespace Global.WRDB.Controls
         ''' <summary>When True, a click anywhere on a row toggles its check box.</summary>
         Public Property CheckOnClick As Boolean
 
-        Public Sub New()
-            View = View.Details
-        End Sub
-
         ''' <summary>Starts the list afresh (no rows, no columns) with these columns.</summary>
         Public Sub AddColumns(ByVal ParamArray Names() As String)
             Clear()
