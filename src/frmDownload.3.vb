@@ -170,7 +170,13 @@ Partial Public Class frmDownload
 
 
     Private Sub lblDataSource_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDataSource.Click
-        If WebProvider IsNot Nothing Then System.Diagnostics.Process.Start(WebProvider.URL)
+        If WebProvider IsNot Nothing Then
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                System.Diagnostics.Process.Start("xdg-open", WebProvider.URL)
+            Else
+                System.Diagnostics.Process.Start(WebProvider.URL)
+            End If
+        End If
     End Sub
 
 

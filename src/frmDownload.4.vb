@@ -49,17 +49,17 @@ Partial Public Class frmDownload
     Private Sub txtFilterParmName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFilterParmName.TextChanged
         'txtFilterName make it an appropriate multi-line text box
         With txtFilterParmName
-            ' The box becomes multiline so that Enter inserts a CrLf. That CrLf is the signal to
-            ' apply the filter.
+            ' The box becomes multiline so that Enter inserts a line break (CrLf on Windows, Lf on
+            ' Mono). Its Lf is the signal to apply the filter.
             If .Visible Then
                 .AcceptsReturn = True
                 .Multiline = True
                 .WordWrap = False
-                If .Text.EndsWith(vbCrLf) Then
+                If .Text.EndsWith(vbLf) Then
                     ' Setting Text raises TextChanged again. The new text no longer ends with
-                    ' CrLf, so the handler does not loop. Every CrLf is removed, not just the
+                    ' Lf, so the handler does not loop. Every Cr and Lf is removed, not just the
                     ' trailing one.
-                    .Text = .Text.Replace(vbCrLf, "")
+                    .Text = .Text.Replace(vbCr, "").Replace(vbLf, "")
                     ' The box stays disabled while the lists refill, so no further typing arrives
                     ' mid-refresh.
                     .Enabled = False
@@ -79,10 +79,10 @@ Partial Public Class frmDownload
                 .AcceptsReturn = True
                 .Multiline = True
                 .WordWrap = False
-                If .Text.EndsWith(vbCrLf) Then
-                    ' Same Enter-to-apply approach as the parameter filter. Clearing the CrLf
+                If .Text.EndsWith(vbLf) Then
+                    ' Same Enter-to-apply approach as the parameter filter. Clearing the line break
                     ' re-enters this handler once without refiltering.
-                    .Text = .Text.Replace(vbCrLf, "")
+                    .Text = .Text.Replace(vbCr, "").Replace(vbLf, "")
                     .Enabled = False
                     FillStationList()
                     .Enabled = True

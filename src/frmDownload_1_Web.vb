@@ -290,6 +290,7 @@ Partial Public Class frmDownload
                         If .Cancelled Then Return False
                         Application.DoEvents()
                     End While
+                    If .Cancelled Then Return False
                 Else
                     If Not .GetResults(txtFilterStaName.Text) Then Return False
                 End If

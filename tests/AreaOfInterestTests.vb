@@ -16,6 +16,20 @@ Public Class AreaOfInterestTests
     End Sub
 
     <Fact>
+    Public Sub StationNameFilterAppliesOnEnter()
+        RunUI(Sub()
+                  Dim frm = OpenDialog(0, #1/1/2019#, #12/31/2021#)
+                  DragArea(frm, 33.95, -84.6, 33.6, -84.1)
+                  frm.tabSelect.SelectedTab = frm.TabPageStations
+                  Application.DoEvents()
+                  ' Enter in Mono's multiline box puts a line feed alone.
+                  frm.txtFilterStaName.Text = "creek" & vbLf
+                  Assert.Equal("creek", frm.txtFilterStaName.Text)
+                  Assert.Equal({"21GAEPD-12030102", "ARCWQ-NANCY01"}, Texts(frm.lvStations).OrderBy(Function(s) s))
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ClickOnMarkerTogglesItsStation()
         RunUI(Sub()
                   Dim frm = OpenDialog(1, #1/1/2020#, #12/31/2020#)

@@ -2,6 +2,7 @@ Imports System.Net
 Imports System.Net.Sockets
 Imports System.Reflection
 Imports WRDB.DataWeb
+Imports WRDB.Project
 
 ''' <summary>The worker-thread contract between frmDownload and its web provider.</summary>
 Public Class ProviderContractTests
@@ -39,19 +40,42 @@ Public Class ProviderContractTests
                   Dim silent As New TcpListener(IPAddress.Loopback, 0)
                   silent.Start()
                   Try
-                      Dim frm = DialogOn(String.Format("http://localhost:{0}/", CType(silent.LocalEndpoint, IPEndPoint).Port))
-                      Dim clickCancel As New Windows.Forms.Timer With {.Interval = 1500}
-                      AddHandler clickCancel.Tick, Sub()
-                                                       clickCancel.Stop()
-                                                       GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.lnkCancel, {New LinkLabelLinkClickedEventArgs(Nothing)})
-                                                   End Sub
-                      clickCancel.Start()
+                      Dim address As String = String.Format("http://localhost:{0}/", CType(silent.LocalEndpoint, IPEndPoint).Port)
+                      Dim frm = DialogOn(address)
+                      Dim cancelSoon = Sub()
+                                           Dim clickCancel As New Windows.Forms.Timer With {.Interval = 1500}
+                                           AddHandler clickCancel.Tick, Sub()
+                                                                            clickCancel.Stop()
+                                                                            GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.lnkCancel, {New LinkLabelLinkClickedEventArgs(Nothing)})
+                                                                            ' The aborted worker ends before the dialog's loop looks at it again.
+                                                                            Threading.Thread.Sleep(500)
+                                                                        End Sub
+                                           clickCancel.Start()
+                                       End Sub
+                      cancelSoon()
                       Dim watch = Stopwatch.StartNew
                       DragArea(frm, 33.95, -84.6, 33.6, -84.1)
                       ' Uncancelled, the request would wait for the 100 s time-out.
                       Assert.InRange(watch.Elapsed.TotalSeconds, 1, 15)
                       Assert.Null(Provider(frm).LastException)
                       Assert.Empty(frm.lvStations.Items)
+
+                      ' Import cancelled: NWIS daily values whose values service never answers.
+                      frm.Dispose()
+                      frm = OpenDialog(2, #6/1/2020#, #6/30/2020#)
+                      GetType(frmDownload).GetField("WebProvider", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm,
+                          New clsNWISProvider("dv", "", "", WRDB.Download.My.Settings.WRDBDownload_NWISSite_SiteService, address))
+                      DragArea(frm, 33.95, -84.6, 33.6, -84.1)
+                      frm.tabSelect.SelectedTab = frm.TabPageParameters
+                      Assert.NotEmpty(frm.lvParameters.CheckedItems)
+                      File.Delete(Path.Combine(clsProject.TempPath, "Data.txt"))
+                      cancelSoon()
+                      watch.Restart()
+                      frm.btnOK.PerformClick()
+                      Assert.InRange(watch.Elapsed.TotalSeconds, 1, 15)
+                      Assert.Empty(TakeMessages)
+                      Assert.NotEqual(DialogResult.OK, frm.DialogResult)
+                      Assert.False(File.Exists(Path.Combine(clsProject.TempPath, "Data.txt")))
                   Finally
                       silent.Stop()
                   End Try

@@ -299,6 +299,9 @@ Namespace GMap.NET.WindowsForms
 
         Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
             If e.Button = DragButton Then Dragging = False
+            ' Windows Forms lets the mouse go before it raises MouseUp; Mono still holds it there, so
+            ' a click elsewhere while a MouseUp handler runs (the area's stations loading) was lost.
+            Capture = False
             MyBase.OnMouseUp(e)
         End Sub
 
