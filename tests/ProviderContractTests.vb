@@ -7,11 +7,10 @@ Imports WRDB.Project
 ''' <summary>The worker-thread contract between frmDownload and its web provider.</summary>
 Public Class ProviderContractTests
 
-    ''' <summary>The dialog on STORET, its provider pointed at Address.</summary>
-    Private Function DialogOn(ByVal Address As String) As frmDownload
-        Dim frm = OpenDialog(0, #1/1/2020#, #12/31/2020#)
-        GetType(frmDownload).GetField("WebProvider", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm,
-            New clsWQXProvider(clsWebProvider.enumProviderType.STORET, "", "", Address, Address))
+    ''' <summary>The dialog on the data source, its provider replaced by Provider.</summary>
+    Private Function DialogOn(ByVal Source As Integer, ByVal Provider As clsWebProvider) As frmDownload
+        Dim frm = OpenDialog(Source, #1/1/2020#, #12/31/2020#)
+        GetType(frmDownload).GetField("WebProvider", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm, Provider)
         Return frm
     End Function
 
@@ -23,7 +22,8 @@ Public Class ProviderContractTests
                   l.Start()
                   Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
                   l.Stop()
-                  Dim frm = DialogOn(String.Format("http://localhost:{0}/", port))
+                  Dim address As String = String.Format("http://localhost:{0}/", port)
+                  Dim frm = DialogOn(0, New clsWQXProvider(clsWebProvider.enumProviderType.STORET, "", "", address, address))
                   DragArea(frm, 33.95, -84.6, 33.6, -84.1)
                   Dim shown = TakeMessages()
                   Assert.Single(shown)
@@ -41,7 +41,7 @@ Public Class ProviderContractTests
                   silent.Start()
                   Try
                       Dim address As String = String.Format("http://localhost:{0}/", CType(silent.LocalEndpoint, IPEndPoint).Port)
-                      Dim frm = DialogOn(address)
+                      Dim frm = DialogOn(0, New clsWQXProvider(clsWebProvider.enumProviderType.STORET, "", "", address, address))
                       Dim cancelSoon = Sub()
                                            Dim clickCancel As New Windows.Forms.Timer With {.Interval = 1500}
                                            AddHandler clickCancel.Tick, Sub()
@@ -62,9 +62,7 @@ Public Class ProviderContractTests
 
                       ' Import cancelled: NWIS daily values whose values service never answers.
                       frm.Dispose()
-                      frm = OpenDialog(2, #6/1/2020#, #6/30/2020#)
-                      GetType(frmDownload).GetField("WebProvider", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm,
-                          New clsNWISProvider("dv", "", "", WRDB.Download.My.Settings.WRDBDownload_NWISSite_SiteService, address))
+                      frm = DialogOn(2, New clsNWISProvider("dv", "", "", WRDB.Download.My.Settings.WRDBDownload_NWISSite_SiteService, address))
                       DragArea(frm, 33.95, -84.6, 33.6, -84.1)
                       frm.tabSelect.SelectedTab = frm.TabPageParameters
                       Assert.NotEmpty(frm.lvParameters.CheckedItems)
