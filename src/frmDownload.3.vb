@@ -192,8 +192,6 @@ Partial Public Class frmDownload
             ClearStations()
             If lstDataSource.SelectedIndex = -1 Then Exit Sub
             WebProvider = DataWeb.clsWebProvider.GetWebProvider(lstDataSource.SelectedIndex)
-            WebProvider.AreaOfInterest = AreaOfInterest
-            WebProvider.dictFIPS = _dictFIPS : WebProvider.dictPCodeLookup = _dictPCodeLookup
             If WebProvider Is Nothing Then
                 If System.Diagnostics.Debugger.IsAttached = False Then
                     WarningMsg("This data source is not yet implemented.")
@@ -202,6 +200,8 @@ Partial Public Class frmDownload
                     Exit Sub
                 End If
             End If
+            WebProvider.AreaOfInterest = AreaOfInterest
+            WebProvider.dictFIPS = _dictFIPS : WebProvider.dictPCodeLookup = _dictPCodeLookup
             Select Case WebProvider.ProviderType
                 Case clsWebProvider.enumProviderType.HISCentral
                     ' Networks goes second and Series last. NCDC uses the same second slot, and

@@ -152,7 +152,7 @@ Partial Public Class frmDownload
                     ' The letter is the initial of the first name word not already taken. For
                     ' example, "Georgia DNR" gets G, then "Georgia EPD" gets E. If every initial
                     ' is taken, it stays "A".
-                    For Each Token As String In kvp.Value.AgencyName.Split(" "c)
+                    For Each Token As String In kvp.Value.AgencyName.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
                         Dim sL = Token.ToUpper.Substring(0, 1)
                         If Not Letters.Contains(sL) Then
                             Letter = sL
@@ -258,6 +258,7 @@ Partial Public Class frmDownload
         If e.Button = Windows.Forms.MouseButtons.Left AndAlso (Control.ModifierKeys = Keys.Control Or AOIButtonClicked) Then
             With (Me.Map)
                 LatLonPt1 = .FromLocalToLatLng(e.X, e.Y)
+                LatLonPt2 = LatLonPt1
                 RectActive = True
             End With
         End If
@@ -394,7 +395,7 @@ Partial Public Class frmDownload
             If MaxValue > 0 Then ProgressBar1.Maximum = MaxValue + 1
             ' A show request is deferred to the timer when the panel was last changed over a
             ' second ago. Hide requests are always immediate and cancel any pending tick.
-            If ShowIt And Now.Subtract(LastProgressTime).Seconds > 1 Then
+            If ShowIt And Now.Subtract(LastProgressTime).TotalSeconds > 1 Then
                 ProgressTimer.Interval = 1000
                 ProgressTimer.Enabled = True
             Else

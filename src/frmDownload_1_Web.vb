@@ -246,7 +246,7 @@ Partial Public Class frmDownload
             lblDataCount.Text = "Unknown"
             Dim ProgressMessage As String = ""
             Dim Progress As Integer = 0
-            If Not QuickCount Then ShowProgress(False, -1, "")
+            If Not QuickCount Then ShowProgress(True, -1, "")
 
             With WebProvider
                 .Initialize(dtStart.Value, dtEnd.Value, lstNCDCDataset.SelectedIndex, lstNCDCCountry.Text, lstNCDCState.Text, GetSelectedNetworkIDs, GetSelectedStations, GetSelectedParameters, GetSelectedSeries)

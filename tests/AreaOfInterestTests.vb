@@ -12,6 +12,10 @@ Public Class AreaOfInterestTests
                   Assert.Equal(-84.6, CDbl(frm.txtLonMin.Text), 1)
                   Assert.Equal(-84.1, CDbl(frm.txtLonMax.Text), 1)
                   Assert.Equal({"21GAEPD-12030101", "21GAEPD-12030102", "21GAEPD-12030103", "ARCWQ-NANCY01"}, Texts(frm.lvStations).OrderBy(Function(s) s))
+                  ' A name with a leading space still gives its agency a marker letter.
+                  Provider(frm).dictAgencies("ARCWQ").AgencyName = " Atlanta Regional Commission"
+                  ClickMap(frm, New PointLatLng(33.842, -84.424))
+                  Assert.Equal("A", Provider(frm).dictAgencies("ARCWQ").Letter)
               End Sub)
     End Sub
 
