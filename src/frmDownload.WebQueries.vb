@@ -38,7 +38,7 @@ Partial Public Class frmDownload
 
             With WebProvider
                 .Initialize(dtStart.Value, dtEnd.Value, lstNCDCDataset.SelectedIndex, lstNCDCCountry.Text, lstNCDCState.Text, GetSelectedNetworkIDs, GetSelectedStations, GetSelectedParameters, GetSelectedSeries)
-                If True Then
+                If UseAsyncCalls Then
                     Dim Progress As Integer = 0
                     Dim ProgressMessage As String = ""
                     ' The provider works on a worker thread while this loop polls it every 200 ms.
@@ -133,7 +133,7 @@ Partial Public Class frmDownload
                 ' Initialize is repeated before each provider call so it sees the selections as
                 ' they are now.
                 .Initialize(dtStart.Value, dtEnd.Value, lstNCDCDataset.SelectedIndex, lstNCDCCountry.Text, lstNCDCState.Text, GetSelectedNetworkIDs, GetSelectedStations, GetSelectedParameters, GetSelectedSeries)
-                If True Then
+                If UseAsyncCalls Then
                     Dim Progress As Integer = 0
                     Dim ProgressMessage As String = ""
                     Dim t As New Thread(AddressOf .GetParameters)
@@ -276,7 +276,7 @@ Partial Public Class frmDownload
             ShowProgress(True, -1, "Retrieving data...")
             With WebProvider
                 .Initialize(dtStart.Value, dtEnd.Value, lstNCDCDataset.SelectedIndex, lstNCDCCountry.Text, lstNCDCState.Text, GetSelectedNetworkIDs, GetSelectedStations, GetSelectedParameters, GetSelectedSeries)
-                If True Then
+                If UseAsyncCalls Then
                     Dim Progress As Integer = 0
                     Dim ProgressMessage As String = ""
                     Dim t As New Thread(AddressOf .GetResults)

@@ -456,7 +456,7 @@ Public Class frmMapping
     Private Sub btnHelp_Click(sender As Object, e As EventArgs) Handles btnHelp.Click
         ' The form must be shown with a frmDownload as Owner, or this line fails.
         Dim f As frmDownload = Owner
-        f.ShowHelp(Me, 22)
+        f.ShowHelp(Me, frmDownload.HelpTopicID)
         f = Nothing
 
     End Sub
