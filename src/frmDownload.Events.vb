@@ -209,7 +209,7 @@ Partial Public Class frmDownload
                     If Not tabSelect.TabPages.Contains(TabPageNetworks) Then tabSelect.TabPages.Insert(1, TabPageNetworks)
                     If Not tabSelect.TabPages.Contains(TabPageSeries) Then tabSelect.TabPages.Insert(tabSelect.TabPages.Count, TabPageSeries)
                     If tabSelect.TabPages.Contains(TabPageNCDC) Then tabSelect.TabPages.Remove(TabPageNCDC)
-                Case clsWebProvider.enumProviderType.NCDC_WebService
+                Case clsWebProvider.enumProviderType.NCDCWebService
                     If tabSelect.TabPages.Contains(TabPageNetworks) Then tabSelect.TabPages.Remove(TabPageNetworks)
                     If tabSelect.TabPages.Contains(TabPageSeries) Then tabSelect.TabPages.Remove(TabPageSeries)
                     If Not tabSelect.TabPages.Contains(TabPageNCDC) Then tabSelect.TabPages.Insert(1, TabPageNCDC)

@@ -59,7 +59,7 @@ Partial Public Class frmDownload
                 ' An exception on the worker thread does not reach this thread, so the provider
                 ' stores it and it is rethrown here for the Catch to report.
                 If Not .LastException Is Nothing Then Throw .LastException
-                If .dictStations.Count = 0 AndAlso .ProviderType = clsWebProvider.enumProviderType.NCDCWebservice AndAlso lvNetworks.CheckedItems.Count > 0 Then
+                If .dictStations.Count = 0 AndAlso .ProviderType = clsWebProvider.enumProviderType.NCDCWebService AndAlso lvNetworks.CheckedItems.Count > 0 Then
                     WarningMsgFmt("No stations having data were found for the selected networks in " & _
                                   "the specified area of interest for the requested date range " & _
                                   "({0:MM/dd/yyyy} - {1:MM/dd/yyyy}). " & _
@@ -94,7 +94,7 @@ Partial Public Class frmDownload
 
             ' For NCDC, parameters are filled before series because the series filter reads the
             ' checked stations and parameters.
-            If WebProvider.ProviderType = clsWebProvider.enumProviderType.NCDCWebservice Then
+            If WebProvider.ProviderType = clsWebProvider.enumProviderType.NCDCWebService Then
                 FillParameterList()
                 FillSeriesList()
             End If

@@ -13,7 +13,7 @@ Namespace Global.WRDB.DataWeb
         Private ReadOnly ServiceURL As String
 
         Public Sub New(ByVal ServiceURL As String)
-            MyBase.New(enumProviderType.NCDCWebservice, "NOAA NCDC Meteorologic Data: daily and hourly weather observations of the National Climatic Data Center; choose country, state and dataset on the Location and Dataset tab (click to open web site).",
+            MyBase.New(enumProviderType.NCDCWebService, "NOAA NCDC Meteorologic Data: daily and hourly weather observations of the National Climatic Data Center; choose country, state and dataset on the Location and Dataset tab (click to open web site).",
                        "https://www.ncei.noaa.gov/")
             Me.ServiceURL = ServiceURL.TrimEnd("/"c) & "/"
         End Sub

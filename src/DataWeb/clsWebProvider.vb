@@ -17,8 +17,7 @@ Namespace Global.WRDB.DataWeb
         Public Enum enumProviderType
             STORET
             NWIS
-            NCDC_WebService
-            NCDCWebservice = NCDC_WebService
+            NCDCWebService
             HISCentral
             DataWeb
         End Enum
