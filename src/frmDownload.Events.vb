@@ -273,7 +273,7 @@ Partial Public Class frmDownload
     End Sub
 
 
-    Private Sub lvParameter_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvParameters.ItemChecked
+    Private Sub lvParameters_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvParameters.ItemChecked
         If lvParameters.Visible Then FillSeriesList()
     End Sub
 
@@ -397,8 +397,7 @@ Partial Public Class frmDownload
                             LastItemClicked.Checked = True
                         End If
                     Else
-                        ' The IIf reduces to True for Select All and False for Select None.
-                        .CheckAll(IIf(sender Is mnuSelectAll, True, False))
+                        .CheckAll(sender Is mnuSelectAll)
                     End If
                     .Visible = True
                     .Refresh()
@@ -423,7 +422,7 @@ Partial Public Class frmDownload
                 With CType(ThisCtrl, CheckedListBox)
                     .Visible = False
                     For i As Integer = 0 To .Items.Count - 1
-                        .SetItemChecked(i, IIf(sender Is mnuSelectAll, True, False))
+                        .SetItemChecked(i, sender Is mnuSelectAll)
                     Next
                     .Visible = True
                     ' Any bulk change to a checked list box rebuilds the station list.
@@ -437,7 +436,7 @@ Partial Public Class frmDownload
     Private Sub mnuMap_ItemClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMapSelectAll.Click, mnuMapSelectNone.Click
         With lvStations
             .Visible = False
-            .CheckAll(IIf(sender Is mnuMapSelectAll, True, False))
+            .CheckAll(sender Is mnuMapSelectAll)
             .Visible = True
         End With
         DrawStations()

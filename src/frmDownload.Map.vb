@@ -142,8 +142,8 @@ Partial Public Class frmDownload
 
             'For each Agency assign a letter and color and include ID in ToolTipText.
             For Each kvp As KeyValuePair(Of String, clsAgency) In WebProvider.dictAgencies
-                ' Colors cycle through lstColors. With 5 colors, the sixth agency reuses the first
-                ' color.
+                ' Colors cycle through lstColors. With 10 colors, the eleventh agency reuses the
+                ' first color.
                 kvp.Value.Color = lstColors(i Mod lstColors.Length)
                 Dim Letter As Char = "A"
                 If String.IsNullOrEmpty(kvp.Value.AgencyName) Then
@@ -371,14 +371,13 @@ Partial Public Class frmDownload
     End Function
 
     Private Sub ProgressTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgressTimer.Tick
-        ' This local shadows the ShowProgress methods. It is always True, so the tick only ever
-        ' shows the panel.
-        Dim ShowProgress As Boolean = True
-        pnlProgress.Visible = ShowProgress
-        lnkCancel.Visible = ShowProgress
-        lblInfo.Visible = Not ShowProgress And AreaOfInterest.IsEmpty
-        pnlResults.Visible = Not ShowProgress And Not AreaOfInterest.IsEmpty
-        Cursor = IIf(ShowProgress, Cursors.WaitCursor, Cursors.Default)
+        ' ShowIt is always True, so the tick only ever shows the panel.
+        Dim ShowIt As Boolean = True
+        pnlProgress.Visible = ShowIt
+        lnkCancel.Visible = ShowIt
+        lblInfo.Visible = Not ShowIt And AreaOfInterest.IsEmpty
+        pnlResults.Visible = Not ShowIt And Not AreaOfInterest.IsEmpty
+        Cursor = IIf(ShowIt, Cursors.WaitCursor, Cursors.Default)
         ' The timer is one-shot. Each tick disables it after showing the panel.
         ProgressTimer.Enabled = False
     End Sub

@@ -436,7 +436,7 @@ Public Class GMapMarkerStation
         ' The offset puts the image's bottom centre on the point. For 16x24 it is (-8, -24). An
         ' odd width such as 15 gives -7.5, which converts to -8 because .NET rounds halves to the
         ' even number.
-        Me.Offset = New Point((0 - Me.Size.Width) / 2, 0 - Me.Size.Height)
+        Me.Offset = New Point(-Me.Size.Width / 2, -Me.Size.Height)
 
         Me.ToolTipText = ToolTip
         Me.ToolTipMode = MarkerTooltipMode.OnMouseOver

@@ -198,16 +198,13 @@ Partial Public Class frmDownload
             Dim Parms As List(Of String) = GetSelectedParameters()
 
             For Each tSeries As HISCentral.SeriesRecord In WebProvider.dictSeries.Values
-                Dim si As HISCentral.SeriesRecord = tSeries
                 Dim stationID As String = tSeries.location
                 Dim varname As String = tSeries.VarCode
 
                 ' A series is kept only when its station is checked and either its variable code
                 ' or its concept keyword is checked.
                 If Stations.Contains(stationID) AndAlso (Parms.Contains(varname) OrElse Parms.Contains(tSeries.conceptKeyword)) Then
-                    Dim s As String = ""
-                    If s = "" Then s = si.VarName
-                    lvSeries.AddRow(tSeries, si.ServCode, s, si.Sitename)
+                    lvSeries.AddRow(tSeries, tSeries.ServCode, tSeries.VarName, tSeries.Sitename)
                 End If
             Next
             lvSeriesInfo.Clear()

@@ -50,14 +50,13 @@ Public Class frmMapping
                 _Project.DB.FillPickList(lstStorResults, "", Choose(xSta, "Stations", "PCodes"), Choose(xSta, "Station_ID", "PCode"), Choose(xSta, "Station_Name", "Anal_Name"), "(Create New)", "", "")
 
                 Dim dg As DataGridView = Choose(xSta, dgStations, dgParameters)
-                Dim dtSource As DataTable = dtb
 
-                dtSource.Columns.Add("Import", GetType(Boolean))            'Import checkbox
-                dtSource.Columns.Add(Choose(xSta, "Station", "Parameter") & " Code", GetType(String))       'Station/Parameter code
-                dtSource.Columns.Add(Choose(xSta, "Station", "Parameter") & " Name", GetType(String))       'Station/Parameter Name
-                dtSource.Columns.Add("Units", GetType(String))           'Units
-                dtSource.Columns.Add("Convert To", GetType(String))     'Option to force convert to a different WRDB.PCode
-                dtSource.Columns.Add("Multiplier", GetType(Single))     'Data multiplier
+                dtb.Columns.Add("Import", GetType(Boolean))            'Import checkbox
+                dtb.Columns.Add(Choose(xSta, "Station", "Parameter") & " Code", GetType(String))       'Station/Parameter code
+                dtb.Columns.Add(Choose(xSta, "Station", "Parameter") & " Name", GetType(String))       'Station/Parameter Name
+                dtb.Columns.Add("Units", GetType(String))           'Units
+                dtb.Columns.Add("Convert To", GetType(String))     'Option to force convert to a different WRDB.PCode
+                dtb.Columns.Add("Multiplier", GetType(Single))     'Data multiplier
 
                 Dim arr() As String
                 For Each s As String In lst
@@ -65,13 +64,12 @@ Public Class frmMapping
                     ' with too few fields throws, and the Catch leaves the grids part-filled.
                     arr = (s.Split(vbTab))
                     If xSta = 1 Then
-                        dtSource.Rows.Add(True, arr(0), Strings.Left(arr(1), 60))
+                        dtb.Rows.Add(True, arr(0), Strings.Left(arr(1), 60))
                     Else
-                        dtSource.Rows.Add(True, arr(0), Strings.Left(arr(1), 60), arr(2))
+                        dtb.Rows.Add(True, arr(0), Strings.Left(arr(1), 60), arr(2))
                     End If
                 Next
 
-                dtSource = Nothing  'clears temp datatable  
 
                 With dg
                     .DataSource = dtb
@@ -118,8 +116,7 @@ Public Class frmMapping
                     Next
                 End With
 
-                Dim dgvTmp As Controls.DGVEditor = Choose(xSta, dgvStations, dgvParameters)
-                dgvTmp = New Controls.DGVEditor(dg)
+                Dim dgvTmp As New Controls.DGVEditor(dg)
                 dgvTmp.SetColumnFormat(enumColumnTypes.ComboBox, 4, lstStorResults)
 
                 If xSta = 1 Then
